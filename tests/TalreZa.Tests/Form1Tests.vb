@@ -1,6 +1,3 @@
-Imports System.IO
-Imports Xunit
-
 ' Starts the built TalreZa.exe under Mono, as a user starts it, in a folder of its own.
 ' Needs an X display (xvfb-run), MONO_IOMAP=all and xdotool.
 Public Class Form1Tests
