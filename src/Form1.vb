@@ -1,5 +1,5 @@
 Public Class Form1
-    Dim temp As Integer = 0
+    Dim ticks As Integer = 0
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim sw As IO.StreamWriter
         Try
@@ -28,14 +28,14 @@ Public Class Form1
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
 
         ' One tick per second: 50 after one second, 100 after two, close after three.
-        If (temp = 0) Then
+        If (ticks = 0) Then
             ProgressBar1.Value = 50
-        ElseIf (temp = 1) Then
+        ElseIf (ticks = 1) Then
             ProgressBar1.Value = 100
-        ElseIf (temp >= 2) Then
+        ElseIf (ticks >= 2) Then
             Me.Close()
         End If
 
-        temp = temp + 1
+        ticks = ticks + 1
     End Sub
 End Class
